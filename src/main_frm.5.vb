@@ -8,7 +8,7 @@ Partial Public Class main_frm
     Inherits System.Windows.Forms.Form
 
 #Region "Main Form Specific Subs"
-    Private Sub btnConnect_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnConnect.Click
+    Private Sub btnConnect_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnConnect.Click, ConnectToolStripMenuItem.Click
         ' Each log entry opens the file in append mode, writes and closes it. The file is never
         ' held open between entries.
         If loggingenabled = True Then
@@ -98,7 +98,7 @@ Partial Public Class main_frm
             txtFSpeed.Text = CStr(CInt(P.GetValue(s_csDriverID, "FSpeed", "")))
         End If
 
-        If P.GetValue(s_csDriverID, "RevDirs", "") = True Then
+        If P.GetValue(s_csDriverID, "Slewmode", "") = True Then
             rdoStep.Checked = True
             rdoCont.Checked = False
         Else
@@ -344,7 +344,7 @@ Partial Public Class main_frm
                     idz = mode
                     Dim iddz As Double
                     iddz = CDbl("0")
-                    steps_high = (System.Convert.ToInt16(newpos / 256))
+                    steps_high = (System.Convert.ToInt16(newpos \ 256))
                     steps_low = Math.Abs(newpos - (256 * steps_high))
 
                     ' Below 256 the high byte is 0 and the low byte carries the whole count.
@@ -465,7 +465,7 @@ Partial Public Class main_frm
                     idz = mode
                     Dim iddz As Double
                     iddz = CDbl("0")
-                    steps_high = (System.Convert.ToInt16(newpos / 256))
+                    steps_high = (System.Convert.ToInt16(newpos \ 256))
                     steps_low = Math.Abs(newpos - (256 * steps_high))
 
                     If newpos < 256 Then

@@ -358,12 +358,12 @@ Partial Public Class main_frm
         Dim xyprod(19) As Single
         Dim xsumyprod As Single
         Dim xsumxsqrd As Single
-        Dim count As Integer = -1
+        Dim count As Integer = 0
 
         ' find average for x and y values
         For t As Integer = 0 To UBound(xvals)
-            count = count + 1
             If xvals(t) = 0 Then Exit For
+            count = count + 1
             xavg = xavg + xvals(t)
         Next
         ' With no samples, or temperatures that sum to 0, the slope is 0.
@@ -383,7 +383,7 @@ Partial Public Class main_frm
 
         'find sum (xsumyprod) of product of differences (xyprod) of xval-avg and yval-avg
         'find sum of the squares of the differences of xvals and the average (xsumxsqrd)
-        For t As Integer = 0 To count
+        For t As Integer = 0 To count - 1
             If xvals(t) = 0 Then Exit For
             xdiff(t) = xvals(t) - xavg
             ydiff(t) = yvals(t) - yavg
@@ -485,7 +485,7 @@ Partial Public Class main_frm
         ReadControlArray = retval
     End Function
 
-    Private Sub SaveTempValues()
+    Private Sub SaveTempValues() Handles SaveValuesToolStripMenuItem.Click
         Dim tempfile As System.IO.StreamWriter
         Dim t As Integer
         Dim line As String
@@ -729,6 +729,7 @@ Partial Public Class main_frm
         btnConnect.Text = "Connect"
         DisableFormFontrols()
         tmrTemp.Enabled = False
+        tmrCurrent.Enabled = False
     End Sub
 
     ''' <summary>

@@ -58,7 +58,7 @@ Partial Public Class main_frm
         emptybuffer()
     End Sub
 
-    Private Sub store_slope()
+    Private Sub store_slope() Handles Button1.Click
 
         If Not (IsNumeric(txtSlope.Text)) Then
             MessageBox.Show("Please enter a numeric value between -100 and 100", "LandaTec v1.2", MessageBoxButtons.OK)
