@@ -7,7 +7,7 @@ Imports Microsoft.Win32
 
 Public Class Profile
 
-    Public Property DeviceTypeV As String = "Telescope"
+    Public Property DeviceTypeV As String
 
     Public Function IsRegistered(ByVal DriverID As String) As Boolean
         Using key As RegistryKey = Registry.CurrentUser.OpenSubKey(KeyPath(DriverID, ""))
