@@ -23,10 +23,12 @@ Partial Public Class main_frm
 
         ' A value of "1" marks the unit as linked to ASCOM. Answering Yes only shows a notice: the
         ' controls are left as they were, and the code goes on to the connection steps below.
+        ' Answering No clears the flag, as Reset ASCOM does.
         If P.GetValue(s_csDriverID, "ASCOMLinked", "") = "1" Then
             If MessageBox.Show("It looks like ASCOM is connected to the device is this correct?", "LandaTecv1.2", MessageBoxButtons.YesNo) = DialogResult.Yes Then
                 MessageBox.Show("Software features remain disabled until ASCOM is disconnected", "LandaTecv1.2", MessageBoxButtons.OK)
             Else
+                P.WriteValue(s_csDriverID, "ASCOMLinked", "0")
                 Call EnableFormFontrols()
                 If loggingenabled = True Then
                     Dim Dfile As System.IO.StreamWriter
@@ -302,14 +304,13 @@ Partial Public Class main_frm
             Dfile.Close()
         End If
 
-        ' In continuous mode, command 106 starts the move and the handler exits with all three
-        ' timers off. Focus_In_MouseUp ends the move and turns the temperature and current timers
-        ' back on.
+        ' In continuous mode, command 106 starts the move and the handler exits with the
+        ' temperature and current timers off. Focus_In_MouseUp ends the move and turns them back
+        ' on.
         If rdoCont.Checked = True Then
 
             tmrTemp.Enabled = False
             tmrCurrent.Enabled = False
-            tmrSample.Enabled = False
 
             Call fillbuffer(106, speed, dirs, mode, 0, 0, 0, 0, 0, 0)
 
@@ -332,7 +333,6 @@ Partial Public Class main_frm
 
             tmrTemp.Enabled = False
             tmrCurrent.Enabled = False
-            tmrSample.Enabled = False
 
             If IsNumeric(txtSteps.Text) Then
                 Dim newpos As Integer
@@ -392,7 +392,6 @@ Partial Public Class main_frm
             End If
         End If
 
-        ' tmrSample is not turned back on here, so it stays off after any focus move.
         tmrTemp.Enabled = True
         tmrCurrent.Enabled = True
 
@@ -430,7 +429,6 @@ Partial Public Class main_frm
         If rdoCont.Checked = True Then
             tmrTemp.Enabled = False
             tmrCurrent.Enabled = False
-            tmrSample.Enabled = False
 
             Call fillbuffer(108, speed, dirs, mode, 0, 0, 0, 0, 0, 0)
             If loggingenabled = True Then
@@ -451,7 +449,6 @@ Partial Public Class main_frm
 
             tmrTemp.Enabled = False
             tmrCurrent.Enabled = False
-            tmrSample.Enabled = False
 
             If IsNumeric(txtSteps.Text) Then
                 Dim newpos As Integer
@@ -512,7 +509,7 @@ Partial Public Class main_frm
     End Sub
     ''' <summary>
     ''' Acts only in continuous mode. It sends 79 to end the outward move and turns the timers
-    ''' stopped in Focus_Out_MouseDown back on, except tmrSample.
+    ''' stopped in Focus_Out_MouseDown back on.
     ''' </summary>
     Private Sub Focus_Out_MouseUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Focus_Out.MouseUp
         If rdoCont.Checked = True Then
@@ -529,7 +526,7 @@ Partial Public Class main_frm
     End Sub
     ''' <summary>
     ''' Acts only in continuous mode. It sends 81 to end the inward move and turns the timers back
-    ''' on, except tmrSample.
+    ''' on.
     ''' </summary>
     Private Sub Focus_In_MouseUp(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles Focus_In.MouseUp
         If rdoCont.Checked = True Then

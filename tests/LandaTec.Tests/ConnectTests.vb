@@ -73,4 +73,17 @@ Public Class ConnectTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub NoToTheAscomQuestionEnablesTheControlsForGood()
+        Run(Sub()
+                Start()
+                Store("ASCOMLinked", "1")
+                Answer = DialogResult.No
+                Form.btnConnect.PerformClick()
+                Assert.Equal("0", Stored("ASCOMLinked"))
+                Raise(Form.tmrCurrent, "OnTick")
+                Assert.True(Form.Focus_In.Enabled And Form.tmrTemp.Enabled)
+            End Sub)
+    End Sub
+
 End Class

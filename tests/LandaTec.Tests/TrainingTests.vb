@@ -29,6 +29,11 @@ Public Class TrainingTests
                 Assert.Equal(300000, Form.tmrSample.Interval)
                 Raise(Form.tmrSample, "OnTick")
                 Assert.Equal("5000", Form.txtPos01.Text)
+                Form.rdoStep.Checked = True
+                Press(Form.Focus_Out, "OnMouseDown")
+                Assert.True(Form.tmrSample.Enabled)
+                Raise(Form.tmrSample, "OnTick")
+                Assert.Equal("5010", Form.txtPos02.Text)
                 Form.btnStop.PerformClick()
                 Assert.False(Form.tmrSample.Enabled)
                 Assert.Equal({"Stopped sampling."}, Messages)

@@ -1,6 +1,17 @@
 Public Class WindowTests
     Inherits FormTest
 
+    ' Whether the control lies wholly inside the window's client area, where the user can reach it.
+    Private Function Fits(ByVal control As Control) As Boolean
+        Dim bounds As Rectangle = control.Bounds
+        Dim parent As Control = control.Parent
+        While parent IsNot Form
+            bounds.Offset(parent.Location)
+            parent = parent.Parent
+        End While
+        Return Form.ClientRectangle.Contains(bounds)
+    End Function
+
     <Fact>
     Public Sub NightVisionSwitchesTheColourScheme()
         Run(Sub()
@@ -22,9 +33,11 @@ Public Class WindowTests
                 Form.NetbookModeToolStripMenuItem.PerformClick()
                 Assert.Equal(New Size(507, 304), Form.Size)
                 Assert.False(Form.txtCurrent.Visible)
+                Assert.False(Form.btnConnect.Bounds.IntersectsWith(Form.btnExit.Bounds))
                 Form.NetbookModeToolStripMenuItem.PerformClick()
                 Assert.Equal(New Size(507, 568), Form.Size)
                 Assert.True(Form.txtCurrent.Visible)
+                Assert.True(Fits(Form.btnExp))
             End Sub)
     End Sub
 
@@ -34,8 +47,10 @@ Public Class WindowTests
                 Start()
                 Form.btnExp.PerformClick()
                 Assert.Equal(1150, Form.Width)
+                Assert.True(Fits(Form.GroupBox2) And Fits(Form.GroupBox6))
                 Form.btnExp.PerformClick()
                 Assert.Equal(500, Form.Width)
+                Assert.True(Fits(Form.btnExp))
             End Sub)
     End Sub
 
