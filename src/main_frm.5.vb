@@ -21,12 +21,13 @@ Partial Public Class main_frm
         Dim P As New ASCOM.Helper.Profile
         P.DeviceTypeV = "Focuser"
 
-        ' A value of "1" marks the unit as linked to ASCOM. Answering Yes only shows a notice: the
-        ' controls are left as they were, and the code goes on to the connection steps below.
-        ' Answering No clears the flag, as Reset ASCOM does.
+        ' A value of "1" marks the unit as linked to ASCOM. Answering Yes shows a notice and leaves
+        ' the unit to ASCOM: the connection steps below are skipped, and only a click that
+        ' disconnects goes on. Answering No clears the flag, as Reset ASCOM does.
         If P.GetValue(s_csDriverID, "ASCOMLinked", "") = "1" Then
             If MessageBox.Show("It looks like ASCOM is connected to the device is this correct?", "LandaTecv1.2", MessageBoxButtons.YesNo) = DialogResult.Yes Then
                 MessageBox.Show("Software features remain disabled until ASCOM is disconnected", "LandaTecv1.2", MessageBoxButtons.OK)
+                If btnConnect.Text <> "Connected" Then Exit Sub
             Else
                 P.WriteValue(s_csDriverID, "ASCOMLinked", "0")
                 Call EnableFormFontrols()
@@ -336,7 +337,9 @@ Partial Public Class main_frm
 
             If IsNumeric(txtSteps.Text) Then
                 Dim newpos As Integer
-                newpos = System.Convert.ToInt16(txtSteps.Text)
+                ' A decimal or a count beyond Integer fails to parse and leaves newpos 0, so the
+                ' range message shows.
+                Integer.TryParse(txtSteps.Text, newpos)
                 If newpos < 1 Or newpos > 999 Then
                     MessageBox.Show("Please enter a value between 1 and 999 in the Steps input field.", "LandaTec", MessageBoxButtons.OK)
                 Else
@@ -452,7 +455,7 @@ Partial Public Class main_frm
 
             If IsNumeric(txtSteps.Text) Then
                 Dim newpos As Integer
-                newpos = System.Convert.ToInt16(txtSteps.Text)
+                Integer.TryParse(txtSteps.Text, newpos)
 
                 If newpos < 1 Or newpos > 999 Then
                     MessageBox.Show("Please enter a value between 1 and 999 in the Steps input field.", "LandaTec", MessageBoxButtons.OK)
@@ -792,16 +795,16 @@ Partial Public Class main_frm
         Dim newpos As Integer
 
         If IsNumeric(txtNewPos.Text) Then
-            newpos = System.Convert.ToInt32(txtNewPos.Text)
+            newpos = CInt(txtNewPos.Text)
             ' The target range is 0 to 65535, the span of the two-byte positions the unit reports.
             If newpos < 0 Or newpos > 65535 Then
                 MessageBox.Show("Please enter a numeric value between 0 and 65535", "LandaTec v1.2", MessageBoxButtons.OK)
                 Exit Sub
             End If
 
-            ' txtCurrent must hold an integer here, because Convert.ToInt32 throws on any other
-            ' text.
-            currentpos = System.Convert.ToInt32(txtCurrent.Text)
+            ' CInt rounds a decimal position, as btnSet's range check does, but throws on text
+            ' that is not a number.
+            currentpos = CInt(txtCurrent.Text)
 
             moveto(currentpos, newpos)
             If loggingenabled = True Then

@@ -95,13 +95,13 @@ Partial Public Class main_frm
 
         'Verify the contents of the data in the preset 1 box
         If IsNumeric(txtP1.Text) Then
-            newpos = Convert.ToInt32(txtP1.Text)
+            newpos = CInt(txtP1.Text)
             ' 0..65535 is the range the two-byte step count in moveto can carry.
             If newpos < 0 Or newpos > 65535 Then
                 MessageBox.Show("Please enter a numeric value between 0 and 65535 for Preset 1", "LandaTec", MessageBoxButtons.OK)
                 Exit Sub
             End If
-            oldpos = Convert.ToInt32(txtCurrent.Text)
+            oldpos = CInt(txtCurrent.Text)
             If loggingenabled Then
                 Dim sw As New System.IO.StreamWriter(logfile, True)
                 sw.WriteLine("P1C " & oldpos & " " & newpos & vbCrLf)
@@ -120,12 +120,12 @@ Partial Public Class main_frm
 
         ' verify the contents of the data in the Preset 2 box
         If IsNumeric(txtP2.Text) Then
-            newpos = Convert.ToInt32(txtP2.Text)
+            newpos = CInt(txtP2.Text)
             If newpos < 0 Or newpos > 65535 Then
                 MessageBox.Show("Please enter a numeric value between 0 and 65535 for Preset 2", "LandaTec", MessageBoxButtons.OK)
                 Exit Sub
             End If
-            oldpos = Convert.ToInt32(txtCurrent.Text)
+            oldpos = CInt(txtCurrent.Text)
             If loggingenabled Then
                 Dim sw As New System.IO.StreamWriter(logfile, True)
                 sw.WriteLine("P2C " & oldpos & " " & newpos & vbCrLf)
@@ -144,12 +144,12 @@ Partial Public Class main_frm
 
         ' verify the contents of the data in the Preset 3 box
         If IsNumeric(txtP3.Text) Then
-            newpos = Convert.ToInt32(txtP3.Text)
+            newpos = CInt(txtP3.Text)
             If newpos < 0 Or newpos > 65535 Then
                 MessageBox.Show("Please enter a numeric value between 0 and 65535 for Preset 3", "LandaTec", MessageBoxButtons.OK)
                 Exit Sub
             End If
-            oldpos = Convert.ToInt32(txtCurrent.Text)
+            oldpos = CInt(txtCurrent.Text)
             If loggingenabled Then
                 Dim sw As New System.IO.StreamWriter(logfile, True)
                 sw.WriteLine("P3C " & oldpos & " " & newpos & vbCrLf)
@@ -168,12 +168,12 @@ Partial Public Class main_frm
 
         ' Verify the contents of the data in the Preset 4 box
         If IsNumeric(txtP4.Text) Then
-            newpos = Convert.ToInt32(txtP4.Text)
+            newpos = CInt(txtP4.Text)
             If newpos < 0 Or newpos > 65535 Then
                 MessageBox.Show("Please enter a numeric value between 0 and 65535 for Preset 4", "LandaTec", MessageBoxButtons.OK)
                 Exit Sub
             End If
-            oldpos = Convert.ToInt32(txtCurrent.Text)
+            oldpos = CInt(txtCurrent.Text)
             If loggingenabled Then
                 Dim sw As New System.IO.StreamWriter(logfile, True)
                 sw.WriteLine("P4C " & oldpos & " " & newpos & vbCrLf)
@@ -211,7 +211,6 @@ Partial Public Class main_frm
     End Sub
 
     Private Sub tmrTemp_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrTemp.Tick
-        Dim tmp As Single
         Dim outstr As String
         Dim tempread As Single
         Dim isneg As Boolean
@@ -272,7 +271,7 @@ Partial Public Class main_frm
                 End If
                 lblTemp.Text = outstr
             End If
-            currenttemp = tmp
+            currenttemp = tempread
             ' Sleep runs on the UI thread, so each tick freezes the form for half a second.
             Threading.Thread.Sleep(500)
             profile.WriteValue(LandaTec.main_frm.s_csDriverID, "IsTemp", "0")

@@ -28,10 +28,10 @@ Partial Public Class main_frm
         Dim lsb, msb As Byte
 
 
-        ' DELUXE units take the slope in tenths, so -2.5 is sent as 25. Other units take whole
-        ' numbers, rounded on the Byte conversion.
+        ' DELUXE units take the slope in tenths, so -2.5 is sent as 25, and a size above 25.5 as
+        ' the byte's 255. Other units take whole numbers, rounded on the Byte conversion.
         If DELUXE Then
-            lsb = Math.Abs(slope) * 10
+            lsb = Math.Min(Math.Abs(slope) * 10, 255)
         Else
             lsb = Math.Abs(slope)
 

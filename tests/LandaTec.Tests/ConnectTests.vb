@@ -70,6 +70,14 @@ Public Class ConnectTests
                 Assert.Equal({"It looks like ASCOM is connected to the device is this correct?",
                               "Software features remain disabled until ASCOM is disconnected"}, Messages)
                 Assert.False(Form.Focus_In.Enabled)
+                Assert.Equal("&Connect", Form.btnConnect.Text)
+                Assert.Empty(Sent())
+
+                Store("ASCOMLinked", "0")
+                Form.btnConnect.PerformClick()
+                Store("ASCOMLinked", "1")
+                Form.btnConnect.PerformClick()
+                Assert.Equal("Connect", Form.btnConnect.Text)
             End Sub)
     End Sub
 

@@ -10,6 +10,12 @@ Public Class PositionTests
                 Assert.Equal("0 102 1 44 5 0 1 0 0 0 0", LastSent(102))
                 Assert.Equal("5300", Form.txtCurrent.Text)
                 Assert.Equal("5300", Stored("LastPos"))
+
+                Form.txtCurrent.Text = "5300.4"
+                Form.txtNewPos.Text = "5400.4"
+                Form.btnGoto.PerformClick()
+                Assert.Equal("0 102 0 100 5 0 1 0 0 0 0", LastSent(102))
+                Assert.Equal("5400", Form.txtCurrent.Text)
             End Sub)
     End Sub
 
@@ -52,6 +58,9 @@ Public Class PositionTests
                 Assert.Equal("0 104 11 184 5 0 1 0 0 0 0", LastSent(104))
                 Assert.Equal("2000", Form.txtCurrent.Text)
                 Assert.Equal("2000", Stored("LastPos"))
+                Form.txtP1.Text = "1000.4"
+                Form.btnP1.PerformClick()
+                Assert.Equal("0 104 3 232 5 0 1 0 0 0 0", LastSent(104))
             End Sub)
     End Sub
 
