@@ -1,4 +1,0 @@
-Partial Class main_frm
-    Inherits System.Windows.Forms.Form
-
-End Class
