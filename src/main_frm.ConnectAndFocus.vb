@@ -298,10 +298,9 @@ Partial Public Class main_frm
         dirs = P.GetValue(s_csDriverID, "RevDirs", "")
         mode = P.GetValue(s_csDriverID, "StepMode", "")
         If loggingenabled = True Then
-            Dim sMode As String = CStr(mode)
             Dim Dfile As System.IO.StreamWriter
             Dfile = New System.IO.StreamWriter(logfile, True)
-            Dfile.WriteLine("FINSMA " & sMode & vbNewLine)
+            Dfile.WriteLine("FINSMA " & mode & vbNewLine)
             Dfile.Close()
         End If
 
@@ -316,12 +315,9 @@ Partial Public Class main_frm
             Call fillbuffer(106, speed, dirs, mode, 0, 0, 0, 0, 0, 0)
 
             If loggingenabled = True Then
-                Dim sSpeed As String = CStr(speed)
-                Dim sDirs As String = CStr(dirs)
-                Dim sMode As String = CStr(mode)
                 Dim Dfile As System.IO.StreamWriter
                 Dfile = New System.IO.StreamWriter(logfile, True)
-                Dfile.WriteLine("C106 " & sSpeed & " " & sDirs & " " & sMode & vbNewLine)
+                Dfile.WriteLine("C106 " & speed & " " & dirs & " " & mode & vbNewLine)
                 Dfile.Close()
             End If
 
@@ -343,11 +339,7 @@ Partial Public Class main_frm
                 If newpos < 1 Or newpos > 999 Then
                     MessageBox.Show("Please enter a value between 1 and 999 in the Steps input field.", "LandaTec", MessageBoxButtons.OK)
                 Else
-                    Dim idz As Double
-                    idz = mode
-                    Dim iddz As Double
-                    iddz = CDbl("0")
-                    steps_high = (System.Convert.ToInt16(newpos \ 256))
+                    steps_high = newpos \ 256
                     steps_low = Math.Abs(newpos - (256 * steps_high))
 
                     ' Below 256 the high byte is 0 and the low byte carries the whole count.
@@ -358,14 +350,9 @@ Partial Public Class main_frm
 
                     Call fillbuffer(104, steps_high, steps_low, speed, dirs, mode, 0, 0, 0, 0)
                     If loggingenabled = True Then
-                        Dim sHigh As String = CStr(steps_high)
-                        Dim sLow As String = CStr(steps_low)
-                        Dim sSpeed As String = CStr(speed)
-                        Dim sDirs As String = CStr(dirs)
-                        Dim sMode As String = CStr(mode)
                         Dim Dfile As System.IO.StreamWriter
                         Dfile = New System.IO.StreamWriter(logfile, True)
-                        Dfile.WriteLine("C104 " & sHigh & " " & sLow & " " & sSpeed & " " & sDirs & " " & sMode & vbNewLine)
+                        Dfile.WriteLine("C104 " & steps_high & " " & steps_low & " " & speed & " " & dirs & " " & mode & vbNewLine)
                         Dfile.Close()
                     End If
 
@@ -420,10 +407,9 @@ Partial Public Class main_frm
         dirs = P.GetValue(s_csDriverID, "RevDirs", "")
         mode = P.GetValue(s_csDriverID, "StepMode", "")
         If loggingenabled = True Then
-            Dim sMode As String = CStr(mode)
             Dim Dfile As System.IO.StreamWriter
             Dfile = New System.IO.StreamWriter(logfile, True)
-            Dfile.WriteLine("FOUTSMA " & sMode & vbNewLine)
+            Dfile.WriteLine("FOUTSMA " & mode & vbNewLine)
             Dfile.Close()
         End If
 
@@ -435,12 +421,9 @@ Partial Public Class main_frm
 
             Call fillbuffer(108, speed, dirs, mode, 0, 0, 0, 0, 0, 0)
             If loggingenabled = True Then
-                Dim sSpeed As String = CStr(speed)
-                Dim sDirs As String = CStr(dirs)
-                Dim sMode As String = CStr(mode)
                 Dim Dfile As System.IO.StreamWriter
                 Dfile = New System.IO.StreamWriter(logfile, True)
-                Dfile.WriteLine("C108 " & sSpeed & " " & sDirs & " " & sMode & vbNewLine)
+                Dfile.WriteLine("C108 " & speed & " " & dirs & " " & mode & vbNewLine)
                 Dfile.Close()
             End If
             HidDevice.Write(BufferOut)
@@ -461,11 +444,7 @@ Partial Public Class main_frm
                     MessageBox.Show("Please enter a value between 1 and 999 in the Steps input field.", "LandaTec", MessageBoxButtons.OK)
                 Else
 
-                    Dim idz As Double
-                    idz = mode
-                    Dim iddz As Double
-                    iddz = CDbl("0")
-                    steps_high = (System.Convert.ToInt16(newpos \ 256))
+                    steps_high = newpos \ 256
                     steps_low = Math.Abs(newpos - (256 * steps_high))
 
                     If newpos < 256 Then
@@ -476,14 +455,9 @@ Partial Public Class main_frm
                     Call fillbuffer(102, steps_high, steps_low, speed, dirs, mode, 0, 0, 0, 0)
 
                     If loggingenabled = True Then
-                        Dim sHigh As String = CStr(steps_high)
-                        Dim sLow As String = CStr(steps_low)
-                        Dim sSpeed As String = CStr(speed)
-                        Dim sDirs As String = CStr(dirs)
-                        Dim sMode As String = CStr(mode)
                         Dim Dfile As System.IO.StreamWriter
                         Dfile = New System.IO.StreamWriter(logfile, True)
-                        Dfile.WriteLine("C102 " & sHigh & " " & sLow & " " & sSpeed & " " & sDirs & " " & sMode & vbNewLine)
+                        Dfile.WriteLine("C102 " & steps_high & " " & steps_low & " " & speed & " " & dirs & " " & mode & vbNewLine)
                         Dfile.Close()
                     End If
 

@@ -37,11 +37,11 @@ Partial Public Class main_frm
 
         ' difference is newpos - oldpos; its sign picks the direction code and its magnitude the
         ' step count.
-        difference = -1 * (oldpos - newpos)
+        difference = newpos - oldpos
         steps = Math.Abs(difference)
         ' The step count goes out as two bytes. Example: 1000 steps gives high 3 and low 1000 -
         ' 768 = 232. With both positions in 0..65535, high stays at or below 255.
-        high = Convert.ToInt16(steps \ 256)
+        high = steps \ 256
         low = Math.Abs(steps - (256 * high))
 
         If steps < 256 Then
@@ -81,7 +81,7 @@ Partial Public Class main_frm
         HidDevice.Write(BufferOut)
         emptybuffer()
         ' The reply is read but not inspected; the position is saved whatever it contains.
-        Dim inFullReport As HIDLibrary.HidDeviceData = HidDevice.Read()
+        HidDevice.Read()
         ' txtCurrent and LastPos become the starting point of the next move.
         profile.WriteValue(LandaTec.main_frm.s_csDriverID, "LastPos", CStr(newpos))
         send_lastpos(newpos)
@@ -238,7 +238,7 @@ Partial Public Class main_frm
                 ' Celsius, low byte in Data(2). Example: bytes 144 and 1 give 400, which is 25.0
                 ' °C. Bytes 240 and 255 give 65520; bit 15 is set, 65536 - 65520 = 16, so the
                 ' result is -1.0 °C.
-                tempread = (CInt(inFullReport.Data(2)) + (CInt(inFullReport.Data(3)) * 256))
+                tempread = inFullReport.Data(2) + inFullReport.Data(3) * 256
                 If tempread And 32768 Then
                     isneg = False
                     tempread = 65536 - tempread
@@ -579,7 +579,6 @@ Partial Public Class main_frm
     End Sub
 
     Private Function readtemp() As Single
-        Dim tempstr As String
         Dim tempread As Single
         Dim isneg As Boolean
         Dim icomp As Integer
@@ -597,7 +596,7 @@ Partial Public Class main_frm
             emptybuffer()
             Dim inFullReport As HIDLibrary.HidDeviceData = HidDevice.Read()
             If inFullReport.Data(5) = 34 Then
-                tempread = (CInt(inFullReport.Data(2)) + (CInt(inFullReport.Data(3)) * 256))
+                tempread = inFullReport.Data(2) + inFullReport.Data(3) * 256
                 If tempread And 32768 Then
                     isneg = False
                     tempread = 65536 - tempread

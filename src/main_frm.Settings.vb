@@ -50,8 +50,6 @@ Partial Public Class main_frm
         ' not ASCOMLinked.
         tmrTemp.Enabled = False
 
-        lsb = Int(lsb)
-
         ' Command 64 is the slope packet.
         fillbuffer(64, lsb, msb, 0, 0, 0, 0, 0, 0, 0)
         HidDevice.Write(BufferOut)
@@ -81,9 +79,7 @@ Partial Public Class main_frm
         ' The profile is written before the device, so a failed HID write still leaves the new
         ' slope saved.
         profile1.WriteValue(s_csDriverID, "Slope", txtSlope.Text)
-        Dim temp As Single
-        temp = txtSlope.Text
-        Call sendslope(temp)
+        Call sendslope(txtSlope.Text)
     End Sub
 
     Private Sub chkIgnore_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkIgnore.CheckedChanged
