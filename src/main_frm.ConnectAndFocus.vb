@@ -58,7 +58,7 @@ Partial Public Class main_frm
 
         ' Only the first matching unit is used. When none is found the controls are disabled
         ' again, even though EnableFormFontrols may already have run above.
-        HidDeviceList = HidDevices.Enumerate(&H4D8, &HF976)
+        HidDeviceList = HidDevices.Enumerate(VendorID, ProductID)
 
         If HidDeviceList.Length = 0 Then
             MessageBox.Show("No LandaTec Unit Detected.", "LandaTec v1.2", MessageBoxButtons.OK)
