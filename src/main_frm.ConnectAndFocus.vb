@@ -30,7 +30,7 @@ Partial Public Class main_frm
                 If btnConnect.Text <> "Connected" Then Exit Sub
             Else
                 P.WriteValue(s_csDriverID, "ASCOMLinked", "0")
-                Call EnableFormFontrols()
+                Call EnableFormControls()
                 If loggingenabled = True Then
                     Dim Dfile As System.IO.StreamWriter
                     Dfile = New System.IO.StreamWriter(logfile, True)
@@ -39,7 +39,7 @@ Partial Public Class main_frm
                 End If
             End If
         Else
-            Call EnableFormFontrols()
+            Call EnableFormControls()
         End If
 
         ' The button caption doubles as the connection flag: "Connected" here means this click
@@ -57,12 +57,12 @@ Partial Public Class main_frm
         End If
 
         ' Only the first matching unit is used. When none is found the controls are disabled
-        ' again, even though EnableFormFontrols may already have run above.
+        ' again, even though EnableFormControls may already have run above.
         HidDeviceList = HidDevices.Enumerate(VendorID, ProductID)
 
         If HidDeviceList.Length = 0 Then
             MessageBox.Show("No LandaTec Unit Detected.", "LandaTec v1.2", MessageBoxButtons.OK)
-            Call DisableFormFontrols()
+            Call DisableFormControls()
             Exit Sub
         End If
 
@@ -585,10 +585,10 @@ Partial Public Class main_frm
 
 #Region "Form Control Enable/Disable"
     ''' <summary>
-    ''' This list must stay in step with DisableFormFontrols. It also starts tmrTemp, so temperature
+    ''' This list must stay in step with DisableFormControls. It also starts tmrTemp, so temperature
     ''' polling can begin before a device is open.
     ''' </summary>
-    Private Sub EnableFormFontrols()
+    Private Sub EnableFormControls()
         tmrTemp.Enabled = True
         Focus_In.Enabled = True
         Focus_Out.Enabled = True
@@ -669,10 +669,10 @@ Partial Public Class main_frm
 
     End Sub
     ''' <summary>
-    ''' This is the mirror of EnableFormFontrols. It also stops tmrTemp and blanks the temperature
+    ''' This is the mirror of EnableFormControls. It also stops tmrTemp and blanks the temperature
     ''' label.
     ''' </summary>
-    Private Sub DisableFormFontrols()
+    Private Sub DisableFormControls()
         tmrTemp.Enabled = False
         Focus_In.Enabled = False
         Focus_Out.Enabled = False

@@ -30,7 +30,7 @@ Partial Public Class main_frm
         pb_dv.Visible = True
         pb_nv.Visible = False
         isexpanded = False
-        DisableFormFontrols()
+        DisableFormControls()
 
 
 

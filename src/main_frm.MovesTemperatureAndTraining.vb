@@ -725,7 +725,7 @@ Partial Public Class main_frm
         End If
 
         btnConnect.Text = "Connect"
-        DisableFormFontrols()
+        DisableFormControls()
         tmrTemp.Enabled = False
         tmrCurrent.Enabled = False
     End Sub

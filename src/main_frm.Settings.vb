@@ -138,10 +138,10 @@ Partial Public Class main_frm
         ASCOMLinked = profile.GetValue(s_csDriverID, "ASCOMLinked")
 
         If ASCOMLinked Then
-            DisableFormFontrols()
+            DisableFormControls()
             tmrTemp.Enabled = False
         Else
-            EnableFormFontrols()
+            EnableFormControls()
             tmrTemp.Enabled = True
 
         End If
