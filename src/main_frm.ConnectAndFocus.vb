@@ -332,20 +332,20 @@ Partial Public Class main_frm
             tmrCurrent.Enabled = False
 
             If IsNumeric(txtSteps.Text) Then
-                Dim newpos As Integer
-                ' A decimal or a count beyond Integer fails to parse and leaves newpos 0, so the
+                Dim stepcount As Integer
+                ' A decimal or a count beyond Integer fails to parse and leaves stepcount 0, so the
                 ' range message shows.
-                Integer.TryParse(txtSteps.Text, newpos)
-                If newpos < 1 Or newpos > 999 Then
+                Integer.TryParse(txtSteps.Text, stepcount)
+                If stepcount < 1 Or stepcount > 999 Then
                     MessageBox.Show("Please enter a value between 1 and 999 in the Steps input field.", "LandaTec", MessageBoxButtons.OK)
                 Else
-                    steps_high = newpos \ 256
-                    steps_low = Math.Abs(newpos - (256 * steps_high))
+                    steps_high = stepcount \ 256
+                    steps_low = Math.Abs(stepcount - (256 * steps_high))
 
                     ' Below 256 the high byte is 0 and the low byte carries the whole count.
-                    If newpos < 256 Then
+                    If stepcount < 256 Then
                         steps_high = 0
-                        steps_low = newpos
+                        steps_low = stepcount
                     End If
 
                     Call fillbuffer(104, steps_high, steps_low, speed, dirs, mode, 0, 0, 0, 0)
@@ -437,19 +437,19 @@ Partial Public Class main_frm
             tmrCurrent.Enabled = False
 
             If IsNumeric(txtSteps.Text) Then
-                Dim newpos As Integer
-                Integer.TryParse(txtSteps.Text, newpos)
+                Dim stepcount As Integer
+                Integer.TryParse(txtSteps.Text, stepcount)
 
-                If newpos < 1 Or newpos > 999 Then
+                If stepcount < 1 Or stepcount > 999 Then
                     MessageBox.Show("Please enter a value between 1 and 999 in the Steps input field.", "LandaTec", MessageBoxButtons.OK)
                 Else
 
-                    steps_high = newpos \ 256
-                    steps_low = Math.Abs(newpos - (256 * steps_high))
+                    steps_high = stepcount \ 256
+                    steps_low = Math.Abs(stepcount - (256 * steps_high))
 
-                    If newpos < 256 Then
+                    If stepcount < 256 Then
                         steps_high = 0
-                        steps_low = newpos
+                        steps_low = stepcount
                     End If
 
                     Call fillbuffer(102, steps_high, steps_low, speed, dirs, mode, 0, 0, 0, 0)

@@ -213,7 +213,7 @@ Partial Public Class main_frm
     Private Sub tmrTemp_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrTemp.Tick
         Dim outstr As String
         Dim tempread As Single
-        Dim isneg As Boolean
+        Dim ispositive As Boolean
         Dim icomp As Integer
         Dim rcomp As Single
         Dim profile As Profile = New ProfileClass()
@@ -240,17 +240,17 @@ Partial Public Class main_frm
                 ' result is -1.0 °C.
                 tempread = inFullReport.Data(2) + inFullReport.Data(3) * 256
                 If tempread And 32768 Then
-                    isneg = False
+                    ispositive = False
                     tempread = 65536 - tempread
                 Else
-                    isneg = True
+                    ispositive = True
                 End If
                 ' Whole degrees come from the bits above the low four, the fraction from the low
                 ' four bits in steps of 1/16. Example: 408 gives 25 + 8/16 = 25.5.
                 icomp = tempread >> 4
                 rcomp = (tempread And 15)
                 rcomp = rcomp / 16
-                If isneg = False Then
+                If ispositive = False Then
                     tempread = (icomp + rcomp) * -1
                 Else
                     tempread = icomp + rcomp
@@ -580,7 +580,7 @@ Partial Public Class main_frm
 
     Private Function readtemp() As Single
         Dim tempread As Single
-        Dim isneg As Boolean
+        Dim ispositive As Boolean
         Dim icomp As Integer
         Dim rcomp As Single
 
@@ -598,15 +598,15 @@ Partial Public Class main_frm
             If inFullReport.Data(5) = 34 Then
                 tempread = inFullReport.Data(2) + inFullReport.Data(3) * 256
                 If tempread And 32768 Then
-                    isneg = False
+                    ispositive = False
                     tempread = 65536 - tempread
                 Else
-                    isneg = True
+                    ispositive = True
                 End If
                 icomp = tempread >> 4
                 rcomp = (tempread And 15)
                 rcomp = rcomp / 16
-                If isneg = False Then
+                If ispositive = False Then
                     tempread = (icomp + rcomp) * -1
                 Else
                     tempread = icomp + rcomp

@@ -25,24 +25,24 @@ Partial Public Class main_frm
 
     Private Sub sendslope(ByVal slope As Single)
 
-        Dim lsb, msb As Byte
+        Dim magnitude, signflag As Byte
 
 
         ' DELUXE units take the slope in tenths, so -2.5 is sent as 25, and a size above 25.5 as
         ' the byte's 255. Other units take whole numbers, rounded on the Byte conversion.
         If DELUXE Then
-            lsb = Math.Min(Math.Abs(slope) * 10, 255)
+            magnitude = Math.Min(Math.Abs(slope) * 10, 255)
         Else
-            lsb = Math.Abs(slope)
+            magnitude = Math.Abs(slope)
 
         End If
 
         ' The second byte is a sign flag: 0 for negative, 1 for zero or positive.
         If slope < 0 Then
-            msb = 0
+            signflag = 0
 
         Else
-            msb = 1
+            signflag = 1
 
         End If
 
@@ -51,7 +51,7 @@ Partial Public Class main_frm
         tmrTemp.Enabled = False
 
         ' Command 64 is the slope packet.
-        fillbuffer(64, lsb, msb, 0, 0, 0, 0, 0, 0, 0)
+        fillbuffer(64, magnitude, signflag, 0, 0, 0, 0, 0, 0, 0)
         HidDevice.Write(BufferOut)
         emptybuffer()
     End Sub
@@ -230,57 +230,57 @@ Partial Public Class main_frm
     Private Sub save_presets()
 
 
-        Dim lsb1, msb1, lsb2, msb2, lsb3, msb3, lsb4, msb4, p1, p2, p3, p4, a As Integer
+        Dim lsb1, msb1, lsb2, msb2, lsb3, msb3, lsb4, msb4, p1, p2, p3, p4, rejected As Integer
 
         Dim profile As ASCOM.Helper.Profile
         profile = New ASCOM.Helper.Profile
         profile.DeviceTypeV = "Focuser"
 
-        a = 0
+        rejected = 0
 
         If IsNumeric(txtP1.Text) Then
             If CInt(txtP1.Text) < 1 Or CInt(txtP1.Text) > 65535 Then
                 MessageBox.Show("Please enter a numeric value between 1 and 65535 (Preset 1)", "LandaTec v1.2", MessageBoxButtons.OK)
-                a = 1
+                rejected = 1
             Else
                 profile.WriteValue(s_csDriverID, "Preset1", txtP1.Text)
             End If
         Else
             ' A non-numeric preset blocks the device packet without showing a message.
-            a = 1
+            rejected = 1
         End If
 
         If IsNumeric(txtP2.Text) Then
             If CInt(txtP2.Text) < 1 Or CInt(txtP2.Text) > 65535 Then
                 MessageBox.Show("Please enter a numeric value between 1 and 65535  (Preset 2)", "LandaTec v1.2", MessageBoxButtons.OK)
-                a = 1
+                rejected = 1
             Else
                 profile.WriteValue(s_csDriverID, "Preset2", txtP2.Text)
             End If
         Else
-            a = 1
+            rejected = 1
         End If
 
         If IsNumeric(txtP3.Text) Then
             If CInt(txtP3.Text) < 1 Or CInt(txtP3.Text) > 65535 Then
                 MessageBox.Show("Please enter a numeric value between 1 and 65535  (Preset 3)", "LandaTec v1.2", MessageBoxButtons.OK)
-                a = 1
+                rejected = 1
             Else
                 profile.WriteValue(s_csDriverID, "Preset3", txtP3.Text)
             End If
         Else
-            a = 1
+            rejected = 1
         End If
 
         If IsNumeric(txtP4.Text) Then
             If CInt(txtP4.Text) < 1 Or CInt(txtP4.Text) > 65535 Then
                 MessageBox.Show("Please enter a numeric value between 1 and 65535  (Preset 4)", "LandaTec v1.2", MessageBoxButtons.OK)
-                a = 1
+                rejected = 1
             Else
                 profile.WriteValue(s_csDriverID, "Preset4", txtP4.Text)
             End If
         Else
-            a = 1
+            rejected = 1
         End If
 
         If DELUXE Then
@@ -288,7 +288,7 @@ Partial Public Class main_frm
             ' The device gets the presets only when all four boxes pass the check. Valid boxes are
             ' still written to the profile one by one, so the profile can hold newer presets than
             ' the device.
-            If a = 0 Then
+            If rejected = 0 Then
                 p1 = txtP1.Text
                 p2 = txtP2.Text
                 p3 = txtP3.Text
